@@ -37,7 +37,7 @@ Public Class TV
         W_TV.TVChannels.SelectedIndex = AKTIFKANALNO - 1
         W_TV.TxtAktifKanalNosu.Text = AKTIFKANALNO
     End Sub
-    Private Sub tvmedia_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent)
+    Private Sub tvmedia_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles tvmedia.PlayStateChange
         ' Starts playback when the player reports Ready, unless the form is closing.
         If e.newState = WMPLib.WMPPlayState.wmppsReady And KAPANIRKENMIDURUYORTV = False Then
             Me.tvmedia.Ctlcontrols.play()
@@ -78,7 +78,7 @@ Public Class TV
             ' Long links are cut to fit the status strip. A 50-character link shows its first 39
             ' characters plus "...", so 42 in all.
             If Len(W_TV.KANALLAR(AKTIFKANALNO, 2).ToString) > dondur Then
-                Me.mmsbilgi.Text = Left(W_TV.KANALLAR(AKTIFKANALNO, 2).ToString, dondur - 4) & "..."
+                Me.mmsbilgi.Text = Strings.Left(W_TV.KANALLAR(AKTIFKANALNO, 2).ToString, dondur - 4) & "..."
             Else
                 Me.mmsbilgi.Text = W_TV.KANALLAR(AKTIFKANALNO, 2)
             End If
@@ -114,7 +114,7 @@ Public Class TV
             Me.Text = W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 1) & " seyrediyorsunuz."
             Dim dondur As Integer = 43
             If Len(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString) > dondur Then
-                Me.mmsbilgi.Text = Left(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString, dondur - 4) & "..."
+                Me.mmsbilgi.Text = Strings.Left(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString, dondur - 4) & "..."
             Else
                 Me.mmsbilgi.Text = W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2)
             End If
@@ -137,7 +137,7 @@ Public Class TV
             If Me.RBTumu.Checked = True Then
                 ' Val reads leading digits only, so "12a" becomes 12. Out-of-range input leaves
                 ' the box open with its text.
-                If Val(Me.TxtKanalNo.Text) > TOPLAMKANALSAYISI Or Val(Me.TxtKanalNo.Text) < 0 Then
+                If Val(Me.TxtKanalNo.Text) > TOPLAMKANALSAYISI Or Val(Me.TxtKanalNo.Text) < 1 Then
                     Exit Sub
                 Else
                     Me.AKTIFKANALNO = Val(Me.TxtKanalNo.Text)
@@ -148,7 +148,7 @@ Public Class TV
                 End If
             End If
             If Me.RbFav1.Checked = True Then
-                If Val(Me.TxtKanalNo.Text) > FAV1SAYISI Or Val(Me.TxtKanalNo.Text) < 0 Then
+                If Val(Me.TxtKanalNo.Text) > FAV1SAYISI Or Val(Me.TxtKanalNo.Text) < 1 Then
                     Exit Sub
                 Else
                     ' In favourites mode, AKTIFKANALNO holds a position in the favourites list,
@@ -212,7 +212,7 @@ Public Class TV
         Me.Location = New Point(My.Computer.Screen.WorkingArea.Width - Me.Width, My.Computer.Screen.WorkingArea.Height - Me.Height)
     End Sub
 
-    Private Sub tvmedia_DoubleClickEvent(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_DoubleClickEvent)
+    Private Sub tvmedia_DoubleClickEvent(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_DoubleClickEvent) Handles tvmedia.DoubleClickEvent
         tvmedia.fullScreen = Me.Enabled
     End Sub
 
