@@ -3,8 +3,6 @@
 ' and shows both as text so that a person sees which link plays where.
 Namespace Global.WMPLib
     Public Enum WMPPlayState
-        wmppsStopped = 1
-        wmppsPlaying = 3
         wmppsReady = 10
     End Enum
 End Namespace
@@ -31,12 +29,12 @@ Namespace Global.AxWMPLib
         Public Playing As Boolean
         Public Property OcxState As AxHost.State
         Public Property fullScreen As Boolean
+        Public Property volume As Integer = 50
 
         ' Links hold "&", which a label would take for a mnemonic.
         Public Sub New()
             UseMnemonic = False
         End Sub
-        Public Property volume As Integer = 50
 
         ''' <summary>Given a link, the player reports Ready; it plays once play() is called.</summary>
         Public Property URL As String
