@@ -85,8 +85,9 @@ Public Class TV
         End If
 
 
-        If Me.RbFav1.Checked = True Then
+        If Me.RbFav1.Checked = True And LbxFav1.SelectedIndex > -1 Then
             ' Favourites are looked up by the favourites list selection, not by AKTIFKANALNO.
+            ' Until a favourite is chosen, Sonraki and Önceki leave the window as it is.
             TTMMSBilgi.SetToolTip(StatusStrip1, W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2))
             If Not W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString.ToLower.StartsWith("rtmp://") Then
                 rtmci.Stop()

@@ -91,6 +91,8 @@ Public Class TVTests
         Assert.False(T.RBTumu.Checked)
         Assert.True(T.LbxFav1.Visible)
         Assert.False(T.LbxKanallar.Visible)
+        T.SonrakiToolStripMenuItem.PerformClick()
+        Assert.Equal("Yerel Haber seyrediyorsunuz.", T.Text)
         T.LbxFav1.SelectedIndex = 1
         Assert.Equal(MUZIK, T.tvmedia.URL)
         Assert.True(T.tvmedia.Playing)
