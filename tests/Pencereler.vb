@@ -8,6 +8,9 @@
 Public MustInherit Class Pencereler
     Implements IDisposable
 
+    ' The shipped Müzik channel's link, longer than the status strip shows.
+    Protected Const MUZIK As String = "http://localhost:8080/yayin/muzik/canli/yuksek-kalite/akis.asf"
+
     Protected Function AnaPencere() As W_TV
         Dim W As W_TV = My.MyProject.Forms.W_TV
         W.Show()

@@ -1,8 +1,6 @@
 Public Class TVTests
     Inherits Pencereler
 
-    Const MUZIK As String = "http://localhost:8080/yayin/muzik/canli/yuksek-kalite/akis.asf"
-
     Private Function SAGALT(ByVal T As TV) As Point
         Return New Point(Screen.PrimaryScreen.WorkingArea.Width - T.Width, Screen.PrimaryScreen.WorkingArea.Height - T.Height)
     End Function

@@ -1,8 +1,6 @@
 Public Class W_TVTests
     Inherits Pencereler
 
-    Const MUZIK As String = "http://localhost:8080/yayin/muzik/canli/yuksek-kalite/akis.asf"
-
     <Fact>
     Public Sub LoadingFillsTablesListsAndCountAndPlaysTheFirstChannel()
         Dim W As W_TV = AnaPencere()
