@@ -217,7 +217,7 @@ Public Class TV
         tvmedia.fullScreen = Me.Enabled
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeAcikYazi.Click
+    Private Sub ListeAcikYazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeAcikYazi.Click
         ' LISTEACIK is reset to 0 or 1 after each toggle. The second check sees the new value, so
         ' one click flips the state only once.
         LISTEACIK = LISTEACIK + 1
