@@ -67,9 +67,7 @@ Public Class TV
                 tvmedia.Ctlcontrols.stop()
                 tvmedia.Visible = False
                 Try
-                    Dim komut As String = ""
-                    komut = "http://fpdownload.adobe.com/strobe/FlashMediaPlayback_101.swf?src=" & W_TV.KANALLAR(AKTIFKANALNO, 2) & "&streamType=live&autoPlay=true"
-                    rtmci.LoadMovie(0, komut)
+                    rtmci.LoadMovie(0, "http://fpdownload.adobe.com/strobe/FlashMediaPlayback_101.swf?src=" & W_TV.KANALLAR(AKTIFKANALNO, 2) & "&streamType=live&autoPlay=true")
                 Catch ex As Exception
                 End Try
             End If
@@ -106,9 +104,7 @@ Public Class TV
                 tvmedia.Ctlcontrols.stop()
                 tvmedia.Visible = False
                 Try
-                    Dim komut As String = ""
-                    komut = "http://fpdownload.adobe.com/strobe/FlashMediaPlayback_101.swf?src=" & W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2) & "&streamType=live&autoPlay=true"
-                    rtmci.LoadMovie(0, komut)
+                    rtmci.LoadMovie(0, "http://fpdownload.adobe.com/strobe/FlashMediaPlayback_101.swf?src=" & W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2) & "&streamType=live&autoPlay=true")
                 Catch ex As Exception
                 End Try
             End If
