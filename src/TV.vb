@@ -47,7 +47,7 @@ Public Class TV
     Private Sub AYARLA()
         If Me.RBTumu.Checked = True Then
             TTMMSBilgi.SetToolTip(StatusStrip1, W_TV.KANALLAR(AKTIFKANALNO, 2))
-            If Not W_TV.KANALLAR(AKTIFKANALNO, 2).ToString.ToLower.StartsWith("rtmp://") Then
+            If Not W_TV.KANALLAR(AKTIFKANALNO, 2).ToLower.StartsWith("rtmp://") Then
                 rtmci.Stop()
                 rtmci.LoadMovie(0, 0)
                 rtmci.Visible = False
@@ -61,7 +61,7 @@ Public Class TV
             ' An http link ending in .flv also passes the check above, so it first goes to the
             ' media player. This block runs after it and moves the link to the flash player. Keep
             ' the two blocks in this order.
-            If W_TV.KANALLAR(AKTIFKANALNO, 2).ToString.ToLower.StartsWith("rtmp://") Or (W_TV.KANALLAR(AKTIFKANALNO, 2).ToString.ToLower.StartsWith("http://") And W_TV.KANALLAR(AKTIFKANALNO, 2).ToString.ToLower.EndsWith(".flv")) Then
+            If W_TV.KANALLAR(AKTIFKANALNO, 2).ToLower.StartsWith("rtmp://") Or (W_TV.KANALLAR(AKTIFKANALNO, 2).ToLower.StartsWith("http://") And W_TV.KANALLAR(AKTIFKANALNO, 2).ToLower.EndsWith(".flv")) Then
                 rtmci.Visible = True
                 tvmedia.URL = ""
                 tvmedia.Ctlcontrols.stop()
@@ -75,8 +75,8 @@ Public Class TV
             Dim dondur As Integer = 43
             ' Long links are cut to fit the status strip. A 50-character link shows its first 39
             ' characters plus "...", so 42 in all.
-            If Len(W_TV.KANALLAR(AKTIFKANALNO, 2).ToString) > dondur Then
-                Me.mmsbilgi.Text = Strings.Left(W_TV.KANALLAR(AKTIFKANALNO, 2).ToString, dondur - 4) & "..."
+            If Len(W_TV.KANALLAR(AKTIFKANALNO, 2)) > dondur Then
+                Me.mmsbilgi.Text = Strings.Left(W_TV.KANALLAR(AKTIFKANALNO, 2), dondur - 4) & "..."
             Else
                 Me.mmsbilgi.Text = W_TV.KANALLAR(AKTIFKANALNO, 2)
             End If
@@ -87,7 +87,7 @@ Public Class TV
             ' Favourites are looked up by the favourites list selection, not by AKTIFKANALNO.
             ' Until a favourite is chosen, Sonraki and Önceki leave the window as it is.
             TTMMSBilgi.SetToolTip(StatusStrip1, W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2))
-            If Not W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString.ToLower.StartsWith("rtmp://") Then
+            If Not W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToLower.StartsWith("rtmp://") Then
                 rtmci.Stop()
                 rtmci.LoadMovie(0, 0)
                 rtmci.Visible = False
@@ -98,7 +98,7 @@ Public Class TV
                 Catch ex As Exception
                 End Try
             End If
-            If W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString.ToLower.StartsWith("rtmp://") Or (W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString.ToLower.StartsWith("http://") And W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString.ToLower.EndsWith(".flv")) Then
+            If W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToLower.StartsWith("rtmp://") Or (W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToLower.StartsWith("http://") And W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToLower.EndsWith(".flv")) Then
                 rtmci.Visible = True
                 tvmedia.URL = ""
                 tvmedia.Ctlcontrols.stop()
@@ -110,8 +110,8 @@ Public Class TV
             End If
             Me.Text = W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 1) & " seyrediyorsunuz."
             Dim dondur As Integer = 43
-            If Len(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString) > dondur Then
-                Me.mmsbilgi.Text = Strings.Left(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2).ToString, dondur - 4) & "..."
+            If Len(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2)) > dondur Then
+                Me.mmsbilgi.Text = Strings.Left(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2), dondur - 4) & "..."
             Else
                 Me.mmsbilgi.Text = W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2)
             End If
