@@ -72,11 +72,11 @@ Public Class TV
                 End Try
             End If
             Me.Text = W_TV.KANALLAR(AKTIFKANALNO, 1) & " seyrediyorsunuz."
-            Dim dondur As Integer = 43
+            Dim sinir As Integer = 43
             ' Long links are cut to fit the status strip. A 50-character link shows its first 39
             ' characters plus "...", so 42 in all.
-            If Len(W_TV.KANALLAR(AKTIFKANALNO, 2)) > dondur Then
-                Me.mmsbilgi.Text = Strings.Left(W_TV.KANALLAR(AKTIFKANALNO, 2), dondur - 4) & "..."
+            If Len(W_TV.KANALLAR(AKTIFKANALNO, 2)) > sinir Then
+                Me.mmsbilgi.Text = Strings.Left(W_TV.KANALLAR(AKTIFKANALNO, 2), sinir - 4) & "..."
             Else
                 Me.mmsbilgi.Text = W_TV.KANALLAR(AKTIFKANALNO, 2)
             End If
@@ -109,9 +109,9 @@ Public Class TV
                 End Try
             End If
             Me.Text = W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 1) & " seyrediyorsunuz."
-            Dim dondur As Integer = 43
-            If Len(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2)) > dondur Then
-                Me.mmsbilgi.Text = Strings.Left(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2), dondur - 4) & "..."
+            Dim sinir As Integer = 43
+            If Len(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2)) > sinir Then
+                Me.mmsbilgi.Text = Strings.Left(W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2), sinir - 4) & "..."
             Else
                 Me.mmsbilgi.Text = W_TV.FAV1KANAL(LbxFav1.SelectedIndex + 1, 2)
             End If
